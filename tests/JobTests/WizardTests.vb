@@ -1,0 +1,26 @@
+''' <summary>Action 1: the wizard, from the data file to the parameter file.</summary>
+Public Class WizardTests
+
+    Public Const Data As String = "T1 T2 Score" & vbLf & "0 1 2.5" & vbLf & "1 1 3.7" & vbLf & "0 0 1.2" & vbLf & "1 NA 4.1"
+
+    ''' <summary>The steps of a run with two yes/no tests, as far as the sampler settings.</summary>
+    Public Shared Function ToSampler(ByVal s As Session) As String
+        s.Write("data.txt", Data)
+        Return "InputDataFile: DataFile=" & s.P("data.txt") & "; Outfile=" & s.P("res.odc") & "; !Ok" & vbLf & _
+            "Prevalence: DiseaseLabel=Flu; alpha=2; beta=8; !proceed" & vbLf & _
+            "ContinuousTest: TestLabel=Score; mumeannonprev=1; mumeanprev=4; muscalenonprev=2; muscaleprev=3; " & _
+            "sdlowernonprev=0; sduppernonprev=5; sdlowerprev=0; sdupperprev=6; K0=0; K1=5; KBY=0.5; !NextButton" & vbLf & _
+            "DichotomousTest: DiagnosticTestLabel=A; SensAlpha=9; SensBeta=1; SpecAlpha=8; SpecBeta=2; !NextTest" & vbLf & _
+            "DichotomousTest: DiagnosticTestLabel=B; SensAlpha=7; SensBeta=3; SpecAlpha=6; SpecBeta=4; !NextTest" & vbLf
+    End Function
+
+    <Fact>
+    Public Sub FullRunWritesTheParameterFile()
+        Dim s As New Session
+        s.Run(ToSampler(s) & "gibbs: niter=1000; burnin=100; !Ok" & vbLf & "UseInits: !Rgen" & vbLf & "ReviewParms: !Ok", "1")
+        Assert.Equal({"False", "False", "2", "2", s.P("data.txt"), s.P("res.odc"), "False", "0", "5", "True", "0.5", _
+                      "True", "Flu", "False", "2", "8", "Score", "1", "4", "False", "2", "False", "3", "0", "0", "5", "6", _
+                      "A", "False", "9", "1", "False", "8", "2", "B", "False", "7", "3", "False", "6", "4", _
+                      "1", "100", "1000", "False", "True"}, s.Out)
+    End Sub
+End Class
