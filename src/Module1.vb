@@ -274,7 +274,7 @@ Module Module1
             ' Parsed as a Boolean. When it is False, five more arguments follow (ROC plot, ROC
             ' text, coordinates, predictive values, likelihood ratios). When it is True, none
             ' follow.
-            If Not parms(nextparm) Then
+            If Not CBool(parms(nextparm)) Then
                 nextparm = nextparm + 1
                 ProgramCompleted.ROCplot.Text = parms(nextparm)
                 nextparm = nextparm + 1
@@ -474,6 +474,8 @@ Module Module1
             ' next line. Index 2 gives 3 chains.
             NChains = Gibbs.nchains.SelectedIndex + 1
             If NChains = 0 Then NChains = 1
+            UseInits.nchains = NChains
+            Inits.NChains = NChains
 
             Do
                 UseInits.ShowDialog()
@@ -835,6 +837,7 @@ Module Module1
                     UserInits = False
 
                 ElseIf ReviewParms.changeparm = 201 Then
+                    UseInits.nchains = NChains
                     Do
                         UseInits.ShowDialog()
                         If UseInits.DialogResult <> Windows.Forms.DialogResult.OK Then

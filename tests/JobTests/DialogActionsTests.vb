@@ -20,11 +20,21 @@ Public Class DialogActionsTests
     Public Sub OutputFilesListsTheRocColumn()
         Dim s As New Session
         s.Run("ProgramCompleted: ?ODC.Text; ?GrpSensSpec.Visible; ?ROCplot.Text; ?LRatios.Text; !Ok", "7", _
-              "False", "main.log", "out.odc", "log.txt", "prev.txt", "False", "0", "roc.png", "roc.txt", "coords.txt", "pv.txt", "lr.txt")
+              "False", "main.log", "out.odc", "log.txt", "prev.txt", "False", "False", "roc.png", "roc.txt", "coords.txt", "pv.txt", "lr.txt")
         Assert.Contains("ProgramCompleted.ODC.Text=out.odc", s.Log)
         Assert.Contains("ProgramCompleted.GrpSensSpec.Visible=True", s.Log)
         Assert.Contains("ProgramCompleted.ROCplot.Text=roc.png", s.Log)
         Assert.Contains("ProgramCompleted.LRatios.Text=lr.txt", s.Log)
+    End Sub
+
+    <Fact>
+    Public Sub OutputFilesWithoutRocDropTheRocColumn()
+        Dim s As New Session
+        s.Run("ProgramCompleted: ?GrpSensSpec.Visible; ?PrevPcnt.Text; ?panelTrap060.Visible; !Ok", "7", _
+              "True", "main.log", "out.odc", "log.txt", "prev.txt", "False", "True")
+        Assert.Contains("ProgramCompleted.GrpSensSpec.Visible=False", s.Log)
+        Assert.Contains("ProgramCompleted.PrevPcnt.Text=prev.txt", s.Log)
+        Assert.Contains("ProgramCompleted.panelTrap060.Visible=True", s.Log)
     End Sub
 
     <Fact>

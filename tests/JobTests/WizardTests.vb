@@ -23,4 +23,34 @@ Public Class WizardTests
                       "A", "False", "9", "1", "False", "8", "2", "B", "False", "7", "3", "False", "6", "4", _
                       "1", "100", "1000", "False", "True"}, s.Out)
     End Sub
+
+    Public Const Chain1 As String = "prev=0.3; s1=0.9; c1=0.8; s2=0.7; c2=0.6; prevmean=4; nonprevmean=1; prevsd=2; nonprevsd=1; !Ok"
+    Public Const Chain2 As String = "prev=0.4; s1=0.8; c1=0.7; s2=0.6; c2=0.5; prevmean=3.5; nonprevmean=1.5; prevsd=1.5; nonprevsd=0.5; !Ok"
+    Public Shared ReadOnly ChainLines As String() = {"0.3", "1", "4", "1", "2", "0.9", "0.8", "0.7", "0.6", _
+                                                     "0.4", "1.5", "3.5", "0.5", "1.5", "0.8", "0.7", "0.6", "0.5"}
+
+    <Fact>
+    Public Sub OwnStartingValuesForTwoChains()
+        Dim s As New Session
+        s.Run(ToSampler(s) & "gibbs: nchains.SelectedIndex=1; !Ok" & vbLf & "UseInits: ?myowninits.Text; !myowninits" & vbLf & _
+              "Inits: ?toplabel.Text; " & Chain1 & vbLf & "Inits: ?toplabel.Text; " & Chain2 & vbLf & "ReviewParms: !Ok", "1")
+        Assert.Contains("UseInits.myowninits.Text=Enter my own initial values  for all chains >>", s.Log)
+        Assert.Contains("Inits.toplabel.Text=Enter initial values for each node below for chain # 1", s.Log)
+        Assert.Contains("Inits.toplabel.Text=Enter initial values for each node below for chain # 2", s.Log)
+        Dim out As String() = s.Out
+        Assert.Equal({"2", "500", "20000", "False", "False"}, out.Skip(41).Take(5))
+        Assert.Equal(ChainLines, out.Skip(46))
+    End Sub
+
+    <Fact>
+    Public Sub ReviewChangesChainsThenInitsSource()
+        Dim s As New Session
+        s.Run(ToSampler(s) & "gibbs: !Ok" & vbLf & "UseInits: !Rgen" & vbLf & "ReviewParms: !ChangeTech" & vbLf & _
+              "gibbs: nchains.SelectedIndex=1; !Ok" & vbLf & "ReviewParms: !ChangeInitsSrc" & vbLf & _
+              "UseInits: ?myowninits.Text; !myowninits" & vbLf & "Inits: " & Chain1 & vbLf & "Inits: " & Chain2 & vbLf & _
+              "ReviewParms: ?lblGibbs.Text; !Ok", "1")
+        Assert.Contains("UseInits.myowninits.Text=Use my own initial values  for all chains >>", s.Log)
+        Assert.Contains("ReviewParms.lblGibbs.Text=Two chains run for 20000 iterations each", s.Log)
+        Assert.Equal(ChainLines, s.Out.Skip(46))
+    End Sub
 End Class
