@@ -2,13 +2,14 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Test-only starter: works the program's dialogs as a user would, then calls Module1.main, which
-''' reads this process's own command-line arguments. The steps come from the file named by
-''' DRIVER_SCRIPT, one a line, "Form: op; op; ...", each applied to the next dialog of that name
-''' that comes on top ("MsgBox" for a message box). An op is "path=value" (path is control or
-''' control.Property, Text by default), "!path" (click), "?path" (write its value to the log),
-''' "close", or for a message box "ok" / "cancel". DRIVER_LOG receives every message box text, the
-''' values asked for, "STUCK" when no step could be applied for 20 seconds, and "UNUSED" when the
-''' program ends before every step was applied.
+''' reads this process's own command-line arguments (Module1.MyFlag instead, with DRIVER_FLAG's
+''' text, where that is set). The steps come from the file named by DRIVER_SCRIPT, one a line,
+''' "Form: op; op; ...", each applied to the next dialog of that name that comes on top ("MsgBox"
+''' for a message box). An op is "path=value" (path is control or control.Property, Text by
+''' default), "!path" (click), "?path" (write its value to the log), "close", or for a message box
+''' "ok" / "cancel". DRIVER_LOG receives every message box text, the values asked for, "STUCK"
+''' when no step could be applied for 20 seconds, and "UNUSED" when the program ends before every
+''' step was applied.
 ''' </summary>
 Module Driver
     Private Const Flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
@@ -27,7 +28,11 @@ Module Driver
         Dim t As New Timer With {.Interval = 150}
         AddHandler t.Tick, AddressOf Tick
         t.Start()
-        VB_BayesContinuousDiagnosticTest.Module1.main()
+        If Environment.GetEnvironmentVariable("DRIVER_FLAG") Is Nothing Then
+            VB_BayesContinuousDiagnosticTest.Module1.main()
+        Else
+            VB_BayesContinuousDiagnosticTest.Module1.MyFlag(Environment.GetEnvironmentVariable("DRIVER_FLAG"))
+        End If
     End Sub
 
     Private Sub Write(ByVal line As String)
@@ -35,17 +40,17 @@ Module Driver
     End Sub
 
     Private Sub Tick(ByVal sender As Object, ByVal e As EventArgs)
-        If (Now - lastProgress).TotalSeconds > 20 Then
-            Write("STUCK at step " & nextStep + 1)
-            Environment.Exit(3)
-        End If
         Dim top As Form = Nothing
         For Each f As Form In Application.OpenForms
             If f.Visible Then top = f
         Next
+        If (Now - lastProgress).TotalSeconds > 20 Then
+            Write("STUCK at step " & nextStep + 1 & If(top Is Nothing, "", " on " & top.GetType.Name & " " & top.Name))
+            Environment.Exit(3)
+        End If
         If top Is Nothing Or nextStep >= steps.Count Then Exit Sub
         Dim isMsgBox As Boolean = top.GetType.Name = "MessageBoxForm"
-        Dim name As String = If(isMsgBox, "MsgBox", top.Name)
+        Dim name As String = If(isMsgBox, "MsgBox", If(top.Name = "", top.GetType.Name, top.Name))
         Dim stepText As String = steps(nextStep)
         Dim colon As Integer = stepText.IndexOf(":")
         If stepText.Substring(0, colon).Trim <> name Then Exit Sub

@@ -43,4 +43,12 @@ Public Class DialogActionsTests
         s.Run("DownloadWinBUGSImmortalityKey: ?Text; !Ok", "8")
         Assert.Contains("DownloadWinBUGSImmortalityKey.Text=WinBUGS immortality key", s.Log)
     End Sub
+
+    <Fact>
+    Public Sub MyFlagShowsTheMessage()
+        Dim s As New Session
+        s.Env("DRIVER_FLAG") = "Check the data file."
+        s.Run("Flag: ?lbl.Text; !Ok", "1")
+        Assert.Contains("Flag.lbl.Text=Check the data file.", s.Log)
+    End Sub
 End Class

@@ -7,6 +7,8 @@ Public Class Session
     ''' <summary>Positional arguments 1 to 15, as Module1.main reads them; index 0 is unused.</summary>
     Public ReadOnly Args As String()
     Public Log As String = String.Empty
+    ''' <summary>More environment variables for the Driver.</summary>
+    Public ReadOnly Env As New Dictionary(Of String, String)
 
     Public Sub New()
         IO.Directory.CreateDirectory(Dir)
@@ -43,6 +45,9 @@ Public Class Session
         info.WorkingDirectory = Dir
         info.EnvironmentVariables("DRIVER_SCRIPT") = P("script.txt")
         info.EnvironmentVariables("DRIVER_LOG") = P("driver.log")
+        For Each pair In Env
+            info.EnvironmentVariables(pair.Key) = pair.Value
+        Next
         Using proc As Process = Process.Start(info)
             Dim errors As String = proc.StandardError.ReadToEnd()
             If Not proc.WaitForExit(60000) Then proc.Kill()

@@ -53,4 +53,28 @@ Public Class WizardTests
         Assert.Contains("ReviewParms.lblGibbs.Text=Two chains run for 20000 iterations each", s.Log)
         Assert.Equal(ChainLines, s.Out.Skip(46))
     End Sub
+
+    <Fact>
+    Public Sub EqualMeansAskWhichGroupHasLargerValuesWithNoYesNoTest()
+        Dim s As New Session
+        s.Write("data.txt", "Score", "1.5", "2.5", "3")
+        s.Run("InputDataFile: DataFile=" & s.P("data.txt") & "; Outfile=" & s.P("res.odc") & "; !Ok" & vbLf & _
+              "Prevalence: DiseaseLabel=Flu; alpha=2; beta=8; !proceed" & vbLf & _
+              "ContinuousTest: ?NextButton.Text; TestLabel=Score; mumeannonprev=2; mumeanprev=2; muscalenonprev=2; muscaleprev=3; " & _
+              "sdlowernonprev=0; sduppernonprev=5; sdlowerprev=0; sdupperprev=6; DoNotPlotROC.Checked=True; !NextButton" & vbLf & _
+              "LargerValuesInWhichGroup: ?lbl.Text; NonDiseased.Checked=True; !Go" & vbLf & _
+              "gibbs: !Ok" & vbLf & "UseInits: !Rgen" & vbLf & "ReviewParms: ?LargerValues.Text; !Ok", "1")
+        Assert.Contains("ContinuousTest.NextButton.Text=Proceed >>", s.Log)
+        Assert.Contains("LargerValuesInWhichGroup.lbl.Text=Please indicate in which group SCORE is expected", s.Log)
+        Assert.Contains("ReviewParms.LargerValues.Text=Larger values are expected to be observed in Non Diseased group.", s.Log)
+        Assert.Equal({"False", "False", "0", "0", s.P("data.txt"), s.P("res.odc"), "True", "False", "Flu"}, s.Out.Take(9))
+        Assert.Equal({"1", "500", "20000", "False", "True"}, s.Out.Skip(23))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAStepAsksToContinueOrCancel()
+        Dim s As New Session
+        s.Run("InputDataFile: close" & vbLf & "Warning: !Continue" & vbLf & "InputDataFile: close" & vbLf & "Warning: !Cancel", "1")
+        Assert.Equal({"CANCELLED"}, s.Out)
+    End Sub
 End Class
