@@ -45,6 +45,8 @@ Public Class Session
         info.WorkingDirectory = Dir
         info.EnvironmentVariables("DRIVER_SCRIPT") = P("script.txt")
         info.EnvironmentVariables("DRIVER_LOG") = P("driver.log")
+        ' The rules on decimal marks are met here in a locale whose decimal mark is a period.
+        info.EnvironmentVariables("LC_ALL") = "C.UTF-8"
         For Each pair In Env
             info.EnvironmentVariables(pair.Key) = pair.Value
         Next
