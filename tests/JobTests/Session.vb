@@ -51,10 +51,10 @@ Public Class Session
             info.EnvironmentVariables(pair.Key) = pair.Value
         Next
         Using proc As Process = Process.Start(info)
-            Dim errors As String = proc.StandardError.ReadToEnd()
-            If Not proc.WaitForExit(60000) Then proc.Kill()
+            Dim errors As Threading.Tasks.Task(Of String) = proc.StandardError.ReadToEndAsync()
+            If Not proc.WaitForExit(60000) Then proc.Kill() : proc.WaitForExit()
             If IO.File.Exists(P("driver.log")) Then Log = IO.File.ReadAllText(P("driver.log"))
-            Assert.True(proc.ExitCode = 0 And Not Log.Contains("STUCK") And Not Log.Contains("UNUSED"), Log & errors)
+            Assert.True(proc.ExitCode = 0 And Not Log.Contains("STUCK") And Not Log.Contains("UNUSED"), Log & errors.Result)
         End Using
     End Sub
 End Class
