@@ -150,6 +150,8 @@ Partial Public Class DichotomousTest
                     ms.LastMu = SpecMu
                     ms.LastSigma = SpecSigma
                 End If
+            ElseIf AnyCommaInNumericEntry Then
+                MsgBox(AnyCommaInNumericEntryMsg)
             Else
                 MsgBox("Both Specificity beta parameters must be numeric.")
             End If
@@ -199,7 +201,7 @@ Partial Public Class DichotomousTest
                 GoTo Done
             End If
             Dim a As Double = CDbl(SensAlpha.Text), b As Double = CDbl(SensBeta.Text)
-            If a > 0 Or b > 0 Then 'a<=0 in one is okay if least one is positive
+            If a > 0 And b > 0 Then
                 ValidatedParms = True
             Else
                 GoTo Done
@@ -219,6 +221,8 @@ Partial Public Class DichotomousTest
             If a <= 0 Or b <= 0 Then
                 ValidatedParms = False
             End If
+        Else
+            ValidatedParms = False
         End If
 Done:
     End Function

@@ -85,9 +85,12 @@ Public Class StepRulesTests
     Public Sub YesNoTestChecks()
         Dim s As New Session
         s.Run(Upto(s, 3) & "DichotomousTest: SensAlpha=0; SensBeta=0; SpecAlpha=8; SpecBeta=2; !NextTest" & vbLf & "MsgBox: ok" & vbLf & _
+              "DichotomousTest: SensBeta=2; !NextTest" & vbLf & "MsgBox: ok" & vbLf & _
               "DichotomousTest: SensAlpha=9; SensBeta=1; SpecBeta=0; !NextTest" & vbLf & "MsgBox: ok" & vbLf & _
+              "DichotomousTest: SpecBeta=; !NextTest" & vbLf & "MsgBox: ok" & vbLf & _
               "DichotomousTest" & CancelAt, "1")
-        Assert.Equal({"Sensitivity beta parameters must both be positive.", "Specificity beta parameters must both be positive."}, Messages(s))
+        Assert.Equal({"Sensitivity beta parameters must both be positive.", "Sensitivity beta parameters must both be positive.", _
+                      "Specificity beta parameters must both be positive.", "Specificity beta parameters must both be positive."}, Messages(s))
     End Sub
 
     <Fact>
