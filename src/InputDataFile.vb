@@ -11,11 +11,7 @@ Public Class InputDataFile
 
     Private Sub Browse2Input_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse2Input.Click
         OpenFileDialog1.Filter = "Executable files (*.txt)|*.txt|All files (*.*)|*.*"
-        OpenFileDialog1.ShowDialog()
-
-        ' ShowDialog's result is not checked; if the dialog is cancelled, FileName keeps the
-        ' earlier choice.
-        If OpenFileDialog1.FileName <> String.Empty Then
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             lblInput.Visible = True
             DataFile.Text = OpenFileDialog1.FileName
         End If
@@ -26,9 +22,7 @@ Public Class InputDataFile
 
     Private Sub Browse2Output_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Browse2Output.Click
         SaveFileDialog1.Filter = "WinBUGS output file (*.odc)|*.odc"
-        SaveFileDialog1.ShowDialog()
-
-        If SaveFileDialog1.FileName <> String.Empty Then
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
             lblOutput.Visible = True
             Outfile.Text = ForcedHtmlExtension(SaveFileDialog1.FileName, "odc")
         End If
@@ -60,9 +54,8 @@ Public Class InputDataFile
         Else
             FileOpen(1, DataFile.Text, OpenMode.Input)
             Input(1, tmp)                          'goto first line
-            ' Split() with no arguments splits on each whitespace character without merging runs,
-            ' so a double space yields an empty field and changes the count.
-            fieldNames = tmp.Trim.Split()
+            ' Runs of whitespace count as one separator.
+            fieldNames = tmp.Trim.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)
 
             'Code data from column to line
             nFields = 0 : nTests = 0
@@ -77,7 +70,9 @@ Public Class InputDataFile
 
             ' nTests counts data lines, not tests, and becomes NDataLines.
             Do While Not EOF(1)                                          'Read 1 study per line
-                s = LineInput(1).Trim.Split()
+                s = LineInput(1).Trim.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)
+                ' Blank lines are skipped.
+                If s.Length = 0 Then Continue Do
                 nTests += 1
 
                 If UBound(s) <> nFields - 1 Then                             'must go through all fields
@@ -95,6 +90,12 @@ Public Class InputDataFile
                                     IsContinuousTest = True : errorLine = nTests : er = 2
                                     If ItalianStyle Then errMsg = "period" Else errMsg = "comma"
                                     errMsg = fieldNames(fld) & " contains a " & errMsg & ", which is not allowed, to avoid ambiguity." & vbNewLine & _
+                                         "Line " & errorLine & ": " & s(fld)
+                                End If
+                            ElseIf Not IsNumeric(s(fld)) Then
+                                If Not IsContinuousTest Then
+                                    IsContinuousTest = True : errorLine = nTests : er = 2
+                                    errMsg = fieldNames(fld) & " contains a value that is neither numeric nor NA." & vbNewLine & _
                                          "Line " & errorLine & ": " & s(fld)
                                 End If
                             Else                                  'goes in here to allow a final answer even after we know and error line

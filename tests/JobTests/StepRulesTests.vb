@@ -24,9 +24,11 @@ Public Class StepRulesTests
         s.Write("nocont.txt", "A B", "0 1", "1 0")
         s.Write("twocont.txt", "A B Score", "0 1.5 2.5", "1 0 3")
         s.Write("allna.txt", "A B Score", "NA 1 2.5", ". 0 3")
-        s.Write("good.txt", "A B Score", "0 1 2.5", "1 NA 3")
+        s.Write("word.txt", "A B Score", "0 1 high")
+        ' Runs of spaces and a blank last line are allowed.
+        s.Write("good.txt", "A  B Score", "0 1  2.5", "1 NA 3", "")
         Dim script As String = String.Empty
-        For Each name As String In {"missing.txt", "fields.txt", "comma.txt", "nocont.txt", "twocont.txt", "allna.txt", "good.txt"}
+        For Each name As String In {"missing.txt", "fields.txt", "comma.txt", "nocont.txt", "twocont.txt", "allna.txt", "word.txt", "good.txt"}
             script &= "InputDataFile: DataFile=" & s.P(name) & "; !Ok" & vbLf & "MsgBox: ok" & vbLf
         Next
         s.Run(script & "InputDataFile" & CancelAt, "1")
@@ -36,6 +38,7 @@ Public Class StepRulesTests
                       "Input data file does not seem to include a continuous test. Use BayesDiagnosticTest instead for this analysis (see link, top right corner).", _
                       "Input data file contains more than one continuous variable (B and SCORE), which this program was not written for.", _
                       "Test A takes no value other than NA.", _
+                      "Score contains a value that is neither numeric nor NA." & vbCrLf & "Line 1: high", _
                       "Select output location (see top File menu)."}, Messages(s))
     End Sub
 
