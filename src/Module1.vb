@@ -1194,7 +1194,8 @@ Module Module1
     ''' <summary>
     ''' Compares dot-separated parts left to right as integers, so "1.10" is newer than "1.9". A
     ''' missing part counts as -1: "1.2.1" is newer than "1.2", and "1.2" is not newer than "1.2.0".
-    ''' Identical strings return False without any comparison.
+    ''' Identical strings return False without any comparison, and so do strings whose parts are
+    ''' all equal, such as "01.2." and "1.2".
     ''' </summary>
     Public Function VersionOnTheWebIsMoreRecent(ByVal wwwVersion As String) As Boolean
         Dim result As Boolean = False
@@ -1227,6 +1228,8 @@ Module Module1
                 End If
                 If wwwSubVersion <> PackageSubVersion Then
                     result = (wwwSubVersion > PackageSubVersion)
+                    finished = True
+                ElseIf wwwVersion.Length = 0 And CurrentVersion.Length = 0 Then
                     finished = True
                 End If
             Loop

@@ -63,6 +63,9 @@ Public Class CallerFilesTests
     <Fact>
     Public Sub NewVersionNoticeIsRememberedOrEndsTheSession()
         Dim s As New Session
+        ' The same version written otherwise is not newer.
+        s.Write("changelog.html", "<!-- Current version: 01.0. -->")
+        s.Run(CancelAtData, "1")
         s.Write("changelog.html", "<html><!-- Current version: 1.2 --></html>")
         s.Run("NewVersionAvailable: ?lblVersion.Text; IgnoreThisVersion.Checked=True; !Ignore4TheMoment" & vbLf & CancelAtData, "1")
         Assert.Contains("NewVersionAvailable.lblVersion.Text=Version 1.2 of DiagTest", s.Log)
