@@ -54,7 +54,8 @@ Public Class ContinuousTest
         Dim DoNotPlotROC As Boolean
     End Structure
     ''' <summary>
-    ''' Holds up to 20 saved tests. The WhichPrevious list index selects the same slot.
+    ''' Holds up to 20 saved tests; later records are not read. The WhichPrevious list index
+    ''' selects the same slot.
     ''' </summary>
     Private PreviousContinuousTest(19) As ContinuousTest.ContinuousTestDescription
 
@@ -95,7 +96,7 @@ Public Class ContinuousTest
             ' and DoNotPlotROC. Reading must follow that order exactly.
             If System.IO.File.Exists(PreviousContinuousTestsList) Then
                 FileOpen(1, PreviousContinuousTestsList, OpenMode.Input)
-                Do Until EOF(1)
+                Do Until EOF(1) Or i = MaxNPREV
                     PreviousContinuousTest(i).label = LineInput(1)
                     WhichPrevious.Items.Add(PreviousContinuousTest(i).label)
                     PreviousContinuousTest(i).mumeannonprev = DecimalStr(LineInput(1), True)

@@ -379,13 +379,14 @@ Module Module1
 
                 ' Six lines per record: label, sensitivity moments flag, two sensitivity numbers,
                 ' specificity moments flag, two specificity numbers. Numbers are converted to the
-                ' local decimal mark. The array has MaxNPREV slots, indices 0 to 19.
+                ' local decimal mark. The array has MaxNPREV slots, indices 0 to 19, so records past
+                ' the 20th are not read.
                 If IO.File.Exists(PreviousDichotomousTestsList) Then
                     testno = 0
                     ' All file I/O here uses file number 1, so only one file may be open at a
                     ' time. Each block closes it before the next one opens.
                     FileOpen(1, PreviousDichotomousTestsList, OpenMode.Input)
-                    Do Until EOF(1)
+                    Do Until EOF(1) Or testno = MaxNPREV
                         PreviousDichotomousTest(testno).label = LineInput(1)
                         PreviousDichotomousTest(testno).sens.DefinedThroughMoments = LineInput(1)
                         If PreviousDichotomousTest(testno).sens.DefinedThroughMoments Then

@@ -13,8 +13,7 @@ Public Class Prevalence
 
 
     ''' <summary>
-    ''' Holds indices 0 to 19, so the listing file can hold at most 20 records before Load runs past
-    ''' the end of the array.
+    ''' Holds indices 0 to 19, so Load reads at most the first 20 records of the listing file.
     ''' </summary>
     Public PreviousDisease(19) As Disease
     Public mu As String
@@ -47,7 +46,7 @@ Public Class Prevalence
                 FileOpen(1, PreviousDiseasesListingFile, OpenMode.Input)
                 ' Each record is four lines in this order: label, the moments flag, then mu and
                 ' sigma or alpha and beta, depending on the flag.
-                While Not EOF(1)
+                While Not EOF(1) And j < MaxNPREV
 
                     PreviousDisease(j).label = LineInput(1)
                     PreviousDisease(j).prev.DefinedThroughMoments = CBool(LineInput(1))

@@ -11,18 +11,24 @@ Public Class CallerFilesTests
     Public Sub SavedPriorsFillTheFormsAndReachTheFile()
         Dim s As New Session
         s.Write("data.txt", WizardTests.Data)
-        s.Write("diseases.txt", "Malaria", "False", "3", "7", "Flu", "True", "0.2", "0.1")
-        s.Write("tests.txt", "Rapid", "False", "9", "1", "True", "0.9", "0.05", "Slide", "False", "8", "2", "False", "7", "3")
-        s.Write("conttests.txt", "ELISA", "1", "4", "False", "2", "True", "0.25", "0", "0", "5", "6", "0", "5", "0.5", "", "True", "False")
+        ' Each file holds 21 records, of which the lists show the first 20.
+        Dim old As Func(Of Integer, String(), String()) = Function(n, record) Enumerable.Repeat(record, n).SelectMany(Function(r) r).ToArray
+        s.Write("diseases.txt", {"Malaria", "False", "3", "7", "Flu", "True", "0.2", "0.1"}.Concat(old(19, {"Old", "False", "1", "1"})).ToArray)
+        s.Write("tests.txt", {"Rapid", "False", "9", "1", "True", "0.9", "0.05", "Slide", "False", "8", "2", "False", "7", "3"}.Concat( _
+                old(19, {"Old", "False", "1", "1", "False", "1", "1"})).ToArray)
+        s.Write("conttests.txt", {"ELISA", "1", "4", "False", "2", "True", "0.25", "0", "0", "5", "6", "0", "5", "0.5", "", "True", "False"}.Concat( _
+                old(20, {"Old", "1", "4", "False", "2", "False", "3", "0", "0", "5", "6", "0", "5", "0.5", "", "True", "False"})).ToArray)
         s.Run("InputDataFile: DataFile=" & s.P("data.txt") & "; Outfile=" & s.P("res.odc") & "; !Ok" & vbLf & _
-              "Prevalence: PreviousDiseases.SelectedIndex=1; !proceed" & vbLf & _
-              "ContinuousTest: WhichPrevious.SelectedIndex=0; ?muscalenonprev.Text; !NextButton" & vbLf & _
-              "DichotomousTest: WhichPrevious.SelectedIndex=0; !NextTest" & vbLf & _
+              "Prevalence: ?PreviousDiseases.Items.Count; PreviousDiseases.SelectedIndex=1; !proceed" & vbLf & _
+              "ContinuousTest: ?WhichPrevious.Items.Count; WhichPrevious.SelectedIndex=0; ?muscalenonprev.Text; !NextButton" & vbLf & _
+              "DichotomousTest: ?WhichPrevious.Items.Count; WhichPrevious.SelectedIndex=0; !NextTest" & vbLf & _
               "DichotomousTest: ?WhichPrevious.Items.Count; WhichPrevious.SelectedIndex=0; !NextTest" & vbLf & ToEnd, "1")
+        Assert.Contains("Prevalence.PreviousDiseases.Items.Count=20", s.Log)
+        Assert.Contains("ContinuousTest.WhichPrevious.Items.Count=20", s.Log)
         ' The non-diseased scale is shown as a precision, like the diseased one, but kept as its s.d.
         Assert.Contains("ContinuousTest.muscalenonprev.Text=0.25", s.Log)
         ' The first test's label is left out of the second test's list.
-        Assert.Contains("DichotomousTest.WhichPrevious.Items.Count=1", s.Log)
+        Assert.Contains("DichotomousTest.WhichPrevious.Items.Count=20" & vbLf & "DichotomousTest.WhichPrevious.Items.Count=19", s.Log)
         Assert.Equal({"False", "0", "5", "True", "0.5", "True", "Flu", "True", "0.2", "0.1", "ELISA", "1", "4", _
                       "False", "2", "True", "0.25", "0", "0", "5", "6", _
                       "Rapid", "False", "9", "1", "True", "0.9", "0.05", "Slide", "False", "8", "2", "False", "7", "3"}, _
