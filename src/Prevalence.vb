@@ -168,7 +168,7 @@ Public Class Prevalence
                 Else
                     a = CDbl(alpha.Text)
                     b = CDbl(beta.Text)
-                    If a <= 0 And b <= 0 Then
+                    If a <= 0 Or b <= 0 Then
                         Valid = False
                     End If
                 End If
