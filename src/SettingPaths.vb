@@ -14,10 +14,8 @@ Public Class SettingPaths
     Private Sub WinBugsBrowse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WinBugsBrowse.Click
 
         OpenFileDialog2.Filter = "Executable files (*.exe)|*.exe"
-        OpenFileDialog2.ShowDialog()
-        ' An empty FileName means no file has been picked yet, so the label keeps its current
-        ' text.
-        If OpenFileDialog2.FileName <> String.Empty Then
+        ' Cancelled, the dialog leaves the label as it was.
+        If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             WinBugs.Text = OpenFileDialog2.FileName
         End If
         ' File dialogs can leave the process's current directory at the browsed folder, so CWD is
@@ -28,8 +26,7 @@ Public Class SettingPaths
     Private Sub RBrowse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RBrowse.Click
 
         OpenFileDialog1.Filter = "Executable files (*.exe)|*.exe"
-        OpenFileDialog1.ShowDialog()
-        If OpenFileDialog1.FileName <> String.Empty Then
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             R.Text = OpenFileDialog1.FileName
         End If
         ChDir(CWD)
