@@ -57,7 +57,7 @@ Public Class ContinuousTest
     ''' Holds up to 20 saved tests; later records are not read. The WhichPrevious list index
     ''' selects the same slot.
     ''' </summary>
-    Private PreviousContinuousTest(19) As ContinuousTest.ContinuousTestDescription
+    Private PreviousContinuousTest(19) As ContinuousTestDescription
 
     Private Sub ContinuousTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -134,7 +134,7 @@ Public Class ContinuousTest
             ' them on Cancel.
             OriginalPriorMean(0) = mumeannonprev.Text
             OriginalPriorMean(1) = mumeanprev.Text
-            NextButton.Text() = "Back to problem description reviewal >>"
+            NextButton.Text = "Back to problem description reviewal >>"
             actiontaken = "review"
         End If
 
@@ -159,7 +159,7 @@ Public Class ContinuousTest
         ' DialogResult is set only when every check passes. Setting it is what closes the modal
         ' dialog.
         If ValidatedParms() Then
-            DialogResult() = DialogResult.OK
+            DialogResult = DialogResult.OK
         End If
 
     End Sub

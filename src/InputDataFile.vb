@@ -201,15 +201,13 @@ Public Class InputDataFile
 
 
     Private Sub inputfile_click(sender As Object, e As EventArgs)
-        Dim itm As New MenuItem
-        itm = CType(sender, MenuItem)
+        Dim itm As MenuItem = CType(sender, MenuItem)
         DataFile.Text = itm.Text
         lblInput.Visible = True
     End Sub
 
     Private Sub outputfile_click(sender As Object, e As EventArgs)
-        Dim itm As New MenuItem
-        itm = CType(sender, MenuItem)
+        Dim itm As MenuItem = CType(sender, MenuItem)
         Outfile.Text = itm.Text
         lblOutput.Visible = True
     End Sub

@@ -154,12 +154,11 @@ Module Module1
         Dim testno, i, chainno As Integer
         ' Chain n is stored at index n - 1.
         Dim StartingValue(MaxNChains) As StartingValues
-        Dim tmpstr(1) As String
         ' Index 0 holds the non-diseased prior mean and index 1 the diseased one.
         Dim tmpdbl() As Double = {0, 0}
         Dim nextparm As Integer = 0
         Dim actioncode As Integer
-        Dim UseAlternateTemporaryDirectory, SEDIn0, SEDIn1 As Boolean
+        Dim UseAlternateTemporaryDirectory As Boolean
 
         InitializeActionCodes()
         AltTempDir.location = String.Empty
@@ -1146,7 +1145,7 @@ Module Module1
         Try
             ' Any download failure leaves html empty and counts as no newer version. The page is
             ' decoded as ASCII.
-            html = System.Text.Encoding.ASCII.GetString(wc.DownloadData(Pkg.ChangeLog)) & String.Empty
+            html = System.Text.Encoding.ASCII.GetString(wc.DownloadData(Pkg.ChangeLog))
         Catch ex As Exception
             MoreRecentVersionAvailable = False
         End Try

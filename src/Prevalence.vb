@@ -204,7 +204,6 @@ Public Class Prevalence
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
-        Dim proc As Process
-        proc = Process.Start(InstructionsManual)
+        Process.Start(InstructionsManual)
     End Sub
 End Class
