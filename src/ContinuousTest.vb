@@ -57,7 +57,7 @@ Public Class ContinuousTest
     ''' Holds up to 20 saved tests; later records are not read. The WhichPrevious list index
     ''' selects the same slot.
     ''' </summary>
-    Private PreviousContinuousTest(19) As ContinuousTestDescription
+    Private PreviousContinuousTest(MaxNPREV - 1) As ContinuousTestDescription
 
     Private Sub ContinuousTest_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -5,7 +5,7 @@ Partial Public Class DichotomousTest
     ''' Maps each WhichPrevious position to its index in PreviousDichotomousTest, because skipped
     ''' labels shift positions. It has room for 20 entries (0 to 19).
     ''' </summary>
-    Public DichIndex(19) As Integer
+    Public DichIndex(MaxNPREV - 1) As Integer
     Public SensMu As String
     Public SensSigma As String
     Public SpecMu As String

@@ -15,7 +15,7 @@ Public Class Prevalence
     ''' <summary>
     ''' Holds indices 0 to 19, so Load reads at most the first 20 records of the listing file.
     ''' </summary>
-    Public PreviousDisease(19) As Disease
+    Public PreviousDisease(MaxNPREV - 1) As Disease
     Public mu As String
     Public sigma As String
     Public DefinedThroughMoments As Boolean

@@ -65,7 +65,7 @@ Public Class gibbs
 
         ' Define the number of Markov chains to be run for any convergence diagnostics
         If Not ReviewingParms Then
-            For i = 1 To 5
+            For i = 1 To MaxNChains
                 nchains.Items.Add(CStr(i))
             Next i
             nchains.SelectedIndex = 0
