@@ -35,15 +35,15 @@ Public Class InputDataFile
 
         'read first line of file to determine number of fields
         Dim dataCoded(2) As Int32, s(2) As String
-        Dim nFields, nTests As Int32
+        Dim nFields, nLines As Int32
 
 
         Dim x As Double, fld As Int32
-        Const Np As Int32 = -1
-        Const Na As Int32 = 1
-        Const Nb As Int32 = 2
-        Dim IsContinuousTest As Boolean = False
-        Dim r As Int32, tgen1(1) As String, fieldNames(2) As String
+        Const CodedMissing As Int32 = -1
+        Const CodedDichotomous As Int32 = 1
+        Const CodedContinuous As Int32 = 2
+        Dim errorFound As Boolean = False
+        Dim r As Int32, dichotomousNames(1) As String, fieldNames(2) As String
         Dim errorLine As Int32
         Dim er As Int32
         Dim errMsg As String = String.Empty
@@ -58,27 +58,27 @@ Public Class InputDataFile
             fieldNames = tmp.Trim.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)
 
             'Code data from column to line
-            nFields = 0 : nTests = 0
+            nFields = 0 : nLines = 0
             ' Header fields past the third are ignored, but every data line must match nFields
             ' exactly. With header "A B C D", nFields is 3, so a 4-value line fails the
             ' field-count check.
             nFields = Math.Min(3, UBound(fieldNames) + 1)
 
             For fld = 0 To nFields - 1
-                dataCoded(fld) = Np
+                dataCoded(fld) = CodedMissing
             Next fld
 
-            ' nTests counts data lines, not tests, and becomes NDataLines.
+            ' nLines counts data lines and becomes NDataLines.
             Do While Not EOF(1)                                          'Read 1 study per line
                 s = LineInput(1).Trim.Split(New Char() {}, StringSplitOptions.RemoveEmptyEntries)
                 ' Blank lines are skipped.
                 If s.Length = 0 Then Continue Do
-                nTests += 1
+                nLines += 1
 
                 If UBound(s) <> nFields - 1 Then                             'must go through all fields
                     ' Not guarded by the earlier flag, so errorLine and er end up holding the last
                     ' line with the wrong field count, overriding a decimal-separator error.
-                    IsContinuousTest = True : errorLine = nTests : er = 1
+                    errorFound = True : errorLine = nLines : er = 1
                 Else
                     For fld = 0 To nFields - 1
                         ' "NA" and "." mark missing values, matched case-insensitively, and never
@@ -86,26 +86,26 @@ Public Class InputDataFile
                         If StrComp(s(fld), "NA", CompareMethod.Text) <> 0 And StrComp(s(fld), ".", CompareMethod.Text) <> 0 Then
                             If ForbiddenDecimalCharacter(s(fld), "") Then     'refuse comma or dot as decimal separator
                                 ' Only the first decimal-separator error is reported.
-                                If Not IsContinuousTest Then
-                                    IsContinuousTest = True : errorLine = nTests : er = 2
+                                If Not errorFound Then
+                                    errorFound = True : errorLine = nLines : er = 2
                                     If ItalianStyle Then errMsg = "period" Else errMsg = "comma"
                                     errMsg = fieldNames(fld) & " contains a " & errMsg & ", which is not allowed, to avoid ambiguity." & vbNewLine & _
                                          "Line " & errorLine & ": " & s(fld)
                                 End If
                             ElseIf Not IsNumeric(s(fld)) Then
-                                If Not IsContinuousTest Then
-                                    IsContinuousTest = True : errorLine = nTests : er = 2
+                                If Not errorFound Then
+                                    errorFound = True : errorLine = nLines : er = 2
                                     errMsg = fieldNames(fld) & " contains a value that is neither numeric nor NA." & vbNewLine & _
                                          "Line " & errorLine & ": " & s(fld)
                                 End If
                             Else                                  'goes in here to allow a final answer even after we know and error line
                                 x = CDbl(s(fld))
                                 ' Any value other than exactly 0 or 1 makes the column continuous
-                                ' for good. Values 0, 1, 0.7 give Nb.
+                                ' for good. Values 0, 1, 0.7 give CodedContinuous.
                                 If x <> 0 And x <> 1 Then              'value must be 0 or 1 (or NA or .)
-                                    dataCoded(fld) = Nb     'continuous
-                                ElseIf dataCoded(fld) = Np Then  'keep flags on Nb or Na signals
-                                    dataCoded(fld) = Na     'dichotomous test
+                                    dataCoded(fld) = CodedContinuous     'continuous
+                                ElseIf dataCoded(fld) = CodedMissing Then  'keep flags on CodedContinuous or CodedDichotomous signals
+                                    dataCoded(fld) = CodedDichotomous     'dichotomous test
                                 End If
                             End If
                         End If
@@ -113,25 +113,25 @@ Public Class InputDataFile
                 End If
             Loop
             FileClose(1)
-            If IsContinuousTest Then
+            If errorFound Then
                 If er = 1 Then
                     errMsg = "Line #" & errorLine & " does not have " & nFields & " fields."
                 End If
             Else
-                NDataLines = nTests
+                NDataLines = nLines
                 'check the fields to see that they are Dicho tests or continuous Test
                 For fld = 0 To nFields - 1
-                    ' A column with only missing values stays Np and is an error.
-                    If dataCoded(fld) = Np Then
+                    ' A column with only missing values stays CodedMissing and is an error.
+                    If dataCoded(fld) = CodedMissing Then
                         errMsg = "Test " & fieldNames(fld) & " takes no value other than NA."
-                    ElseIf dataCoded(fld) = Nb Then
+                    ElseIf dataCoded(fld) = CodedContinuous Then
                         ' The loop keeps going after this error, so ContinuousTestCol ends as the
                         ' last continuous column.
                         If cont_varname.Length > 0 Then errMsg = "Input data file contains more than one continuous variable (" & cont_varname.ToUpper & " and " & fieldNames(fld).ToUpper & "), which this program was not written for."  '2 non-null continuous variables
                         cont_varname = fieldNames(fld)
                         ContinuousTestCol = fld
-                    ElseIf dataCoded(fld) = Na And r < 2 Then
-                        tgen1(r) = fieldNames(fld)
+                    ElseIf dataCoded(fld) = CodedDichotomous And r < 2 Then
+                        dichotomousNames(r) = fieldNames(fld)
                         r += 1
                     End If
                 Next fld
@@ -141,7 +141,7 @@ Public Class InputDataFile
                 ElseIf errMsg.Length = 0 Then     'no problem yet: save number of diagnostics
                     NDichotomousTests = r
                     For fld = 0 To NDichotomousTests - 1
-                        DichotomousVarname(fld) = tgen1(fld).ToUpper
+                        DichotomousVarname(fld) = dichotomousNames(fld).ToUpper
                     Next fld
                     ContinuousVarname = cont_varname.ToUpper
 

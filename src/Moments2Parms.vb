@@ -27,7 +27,7 @@ Public Class Moments2Parms
     Public DefinedThroughMoments As Boolean
 
     Private Sub Moments2Parms_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim mom_mu As Double, mom_sigma As Double, a_minus_one As Double, b As Double
+        Dim mom_mu As Double, mom_sigma As Double, a As Double, b As Double
         Dim varnamePart As String = String.Empty
         Dim EnteredMu As Boolean = False
 
@@ -49,13 +49,13 @@ Public Class Moments2Parms
 
             ' Without both parameters, the last moments entered are restored instead.
             If Len(alpha) > 0 And Len(beta) > 0 Then
-                a_minus_one = CDbl(alpha)
+                a = CDbl(alpha)
                 b = CDbl(beta)
-                If a_minus_one > 0 And b > 0 Then
-                    mom_mu = a_minus_one / (a_minus_one + b)
+                If a > 0 And b > 0 Then
+                    mom_mu = a / (a + b)
                     ' Beta moments: mean = a/(a+b), s.d. = sqrt(ab/(a+b+1))/(a+b). For a=2 and b=3
                     ' this gives mean 0.4 and s.d. 0.2.
-                    mom_sigma = Math.Sqrt(a_minus_one * b / (a_minus_one + b + 1)) / (a_minus_one + b)
+                    mom_sigma = Math.Sqrt(a * b / (a + b + 1)) / (a + b)
                     mu.Text = CStr(mom_mu)
                     sigma.Text = CStr(mom_sigma)
                 End If
@@ -82,7 +82,7 @@ Public Class Moments2Parms
     End Sub
 
     Private Sub Ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ok.Click
-        Dim mom_mu As Double, mom_sigma As Double, a_minus_one As Double, b As Double
+        Dim mom_mu As Double, mom_sigma As Double, a As Double, b As Double
 
         ' Unchanged fields close the form without touching alpha and beta. Clear also resets
         ' AnyChange, so emptied fields leave the previous parameters in place.
@@ -104,15 +104,15 @@ Public Class Moments2Parms
                     Exit Sub
                 Else
                     'Need to compute shape parms from moments asked
-                    a_minus_one = mom_mu * mom_mu * (1 - mom_mu) / mom_sigma / mom_sigma - mom_mu
-                    b = a_minus_one * (1 / mom_mu - 1)
+                    a = mom_mu * mom_mu * (1 - mom_mu) / mom_sigma / mom_sigma - mom_mu
+                    b = a * (1 / mom_mu - 1)
                     ' a is positive only when sigma^2 < mu(1-mu). For mean 0.5 the s.d. must stay
                     ' below 0.5.
-                    If a_minus_one <= 0 Or b <= 0 Then
+                    If a <= 0 Or b <= 0 Then
                         MsgBox("Prior mean and s.d given lead to improper" & Chr(13) & "alpha and beta values: s.d. is too large" & Chr(13) & "for the mean specified.")
                         Exit Sub
                     Else
-                        alpha = CStr(a_minus_one)
+                        alpha = CStr(a)
                         beta = CStr(b)
                         Me.Close()
                     End If

@@ -22,7 +22,7 @@ Public Class ReviewParms
     Public K0, K1, KBY, Klen As String
 
     Private Sub ReviewParms_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim VerticalSpace As Integer = 50
+        Dim MaxLabelLength As Integer = 50
         Dim XOffset As Integer = 8
         Dim yinititems As Integer = 224
         Dim xalgorithms As Integer = 368
@@ -49,12 +49,11 @@ Public Class ReviewParms
         VPrevSD.Text = VerbatimUniformParms(sd0(1), sd1(1))
         VNonPrevSD.Text = VerbatimUniformParms(sd0(0), sd1(0))
 
-        ' VerticalSpace also serves as the maximum label length here, so labels longer than 50
-        ' characters are shortened.
-        DefineLabel(lblTPrev.Text, Prev.DiseaseLabel.Text, "Prevalence", VerticalSpace)
+        ' Labels longer than MaxLabelLength characters are shortened.
+        DefineLabel(lblTPrev.Text, Prev.DiseaseLabel.Text, "Prevalence", MaxLabelLength)
         VPrev.Text = VerbatimBetaParms(Prev.DefinedThroughMoments, Prev.alpha.Text, Prev.beta.Text, Prev.mu, Prev.sigma)
         If ntests >= 1 Then
-            DefineLabel(lblTTest1.Text, DichotomousTestParms(0).label, "Dichotomous test 1", VerticalSpace)
+            DefineLabel(lblTTest1.Text, DichotomousTestParms(0).label, "Dichotomous test 1", MaxLabelLength)
             VSens1.Text = VerbatimBetaParms(DichotomousTestParms(0).sens.DefinedThroughMoments, _
                                             DichotomousTestParms(0).sens.alpha, _
                                             DichotomousTestParms(0).sens.beta, _
@@ -89,7 +88,7 @@ Public Class ReviewParms
             c10ch5.Visible = False
         End If
         If ntests >= 2 Then
-            DefineLabel(lblTTest2.Text, DichotomousTestParms(1).label, "Dichotomous test 2", VerticalSpace)
+            DefineLabel(lblTTest2.Text, DichotomousTestParms(1).label, "Dichotomous test 2", MaxLabelLength)
             VSens2.Text = VerbatimBetaParms(DichotomousTestParms(1).sens.DefinedThroughMoments, _
                                             DichotomousTestParms(1).sens.alpha, _
                                             DichotomousTestParms(1).sens.beta, _
