@@ -87,7 +87,7 @@ Public Class ContinuousTest
 
             End If
 
-            Dim Dum As String
+            Dim kmodebyLine As String
             Dim i As Integer
 
             ' Each record is 17 lines in a fixed order: label, non-diseased mean, diseased mean,
@@ -113,12 +113,12 @@ Public Class ContinuousTest
                     PreviousContinuousTest(i).K1 = DecimalStr(LineInput(1), True)
                     PreviousContinuousTest(i).KBY = DecimalStr(LineInput(1), True)
                     PreviousContinuousTest(i).Klen = LineInput(1)
-                    ' The Kmodeby line comes before DoNotPlotROC in the file, so it is held in Dum
-                    ' until the flag is known. When the curve is off, Kmodeby stays False.
-                    Dum = LineInput(1)
+                    ' The Kmodeby line comes before DoNotPlotROC in the file, so it is held in
+                    ' kmodebyLine until the flag is known. When the curve is off, Kmodeby stays False.
+                    kmodebyLine = LineInput(1)
                     PreviousContinuousTest(i).DoNotPlotROC = LineInput(1)
                     If Not PreviousContinuousTest(i).DoNotPlotROC Then
-                        PreviousContinuousTest(i).Kmodeby = Dum
+                        PreviousContinuousTest(i).Kmodeby = kmodebyLine
                     End If
                     i = i + 1
                 Loop
@@ -333,8 +333,8 @@ Public Class ContinuousTest
 
     Private Sub TauSigma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TauSigma.Click
 
-        Dim TauSigma As Double
-        Dim dummy(1) As String
+        Dim converted As Double
+        Dim storedScaleParm(1) As String
 
         ' Both boxes must hold positive numbers, or be empty, before any conversion. The message
         ' names the mode the boxes were entered in, which is still InPrecision before the flip.
@@ -349,8 +349,8 @@ Public Class ContinuousTest
             End If
             MsgBox(msg)
         Else
-            dummy(0) = ScaleParm(0)
-            dummy(1) = ScaleParm(1)
+            storedScaleParm(0) = ScaleParm(0)
+            storedScaleParm(1) = ScaleParm(1)
             ' The mode is flipped first, so the Xor tests below ask whether the stored form
             ' differs from the new display mode.
             InPrecision = Not InPrecision
@@ -359,16 +359,16 @@ Public Class ContinuousTest
                 ' An empty box is left empty rather than converted.
                 If ScaleParm(0).Length > 0 Then
                     If InPrecision Then
-                        TauSigma = 1 / (ScaleParm(0) ^ 2)
+                        converted = 1 / (ScaleParm(0) ^ 2)
                     Else
-                        TauSigma = 1 / Math.Sqrt(ScaleParm(0))
+                        converted = 1 / Math.Sqrt(ScaleParm(0))
                     End If
                     ' This assignment triggers muscalenonprev_TextChanged, which replaces
                     ' ScaleParm(0) and its flag. The next two lines restore the original from
-                    ' dummy(0), saved before the flip.
-                    muscalenonprev.Text = TauSigma
+                    ' storedScaleParm(0), saved before the flip.
+                    muscalenonprev.Text = converted
                     ScaleDefinedThroughPrecision(0) = Not InPrecision
-                    ScaleParm(0) = dummy(0)
+                    ScaleParm(0) = storedScaleParm(0)
                 End If
             Else
                 ' The stored form matches the new mode, so the entered value is shown as is. A
@@ -379,15 +379,15 @@ Public Class ContinuousTest
             If ScaleDefinedThroughPrecision(1) Xor InPrecision Then
                 If ScaleParm(1).Length > 0 Then
                     If InPrecision Then
-                        TauSigma = 1 / (ScaleParm(1) ^ 2)
+                        converted = 1 / (ScaleParm(1) ^ 2)
                     Else
-                        TauSigma = 1 / Math.Sqrt(ScaleParm(1))
+                        converted = 1 / Math.Sqrt(ScaleParm(1))
                     End If
                     ' Same restore as for the non-diseased group: the TextChanged handler has just
                     ' overwritten ScaleParm(1).
-                    muscaleprev.Text = TauSigma
+                    muscaleprev.Text = converted
                     ScaleDefinedThroughPrecision(1) = Not InPrecision
-                    ScaleParm(1) = dummy(1)
+                    ScaleParm(1) = storedScaleParm(1)
                 End If
             Else
                 muscaleprev.Text = ScaleParm(1)

@@ -94,7 +94,7 @@ Partial Public Class DichotomousTest
         ms.DefinedThroughMoments = sDefinedThroughMoments
         If sDefinedThroughMoments Then
             ms.mu.Text = SensMu
-            ms.sigma.Text = sensSigma
+            ms.sigma.Text = SensSigma
         Else
             CheckParms = PreValidatedParms(SensAlpha.Text, SensBeta.Text)
             If CheckParms Then
@@ -104,8 +104,8 @@ Partial Public Class DichotomousTest
                     ms.alpha = SensAlpha.Text
                     ms.beta = SensBeta.Text
                 Else
-                    ms.LastMu = sensMu
-                    ms.LastSigma = sensSigma
+                    ms.LastMu = SensMu
+                    ms.LastSigma = SensSigma
                 End If
             Else
                 If AnyCommaInNumericEntry Then
@@ -138,8 +138,8 @@ Partial Public Class DichotomousTest
         Dim ms As New Moments2Parms
         ms.DefinedThroughMoments = cDefinedThroughMoments
         If cDefinedThroughMoments Then
-            ms.mu.Text = specMu
-            ms.sigma.Text = specSigma
+            ms.mu.Text = SpecMu
+            ms.sigma.Text = SpecSigma
         Else
             CheckParms = PreValidatedParms(SpecAlpha.Text, SpecBeta.Text)
             If CheckParms Then
@@ -263,7 +263,7 @@ Done:
         Else
             SpecMu = PreviousDichotomousTest(DichIndex(WhichPrevious.SelectedIndex)).spec.mu
             SpecSigma = PreviousDichotomousTest(DichIndex(WhichPrevious.SelectedIndex)).spec.sigma
-            ComputeBetaParms(SpecAlpha.Text, SpecBeta.Text, specMu, specSigma)
+            ComputeBetaParms(SpecAlpha.Text, SpecBeta.Text, SpecMu, SpecSigma)
             ' Restores the flag in case the specificity TextChanged handlers cleared it during
             ' conversion.
             cDefinedThroughMoments = True
