@@ -34,7 +34,7 @@ Partial Class InputDataFile
     Friend WithEvents MenuItem1 As System.Windows.Forms.MenuItem
     Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
     Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents VievTempDir As System.Windows.Forms.MenuItem
+    Friend WithEvents ViewTempDir As System.Windows.Forms.MenuItem
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.
@@ -61,7 +61,7 @@ Partial Class InputDataFile
         Me.MenuItem2 = New System.Windows.Forms.MenuItem
         Me.Label4 = New System.Windows.Forms.Label
         Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog
-        Me.VievTempDir = New System.Windows.Forms.MenuItem
+        Me.ViewTempDir = New System.Windows.Forms.MenuItem
         Me.SuspendLayout()
         '
         'DataFile
@@ -168,7 +168,7 @@ Partial Class InputDataFile
         'MenuItem1
         '
         Me.MenuItem1.Index = 1
-        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem2, Me.VievTempDir})
+        Me.MenuItem1.MenuItems.AddRange(New System.Windows.Forms.MenuItem() {Me.MenuItem2, Me.ViewTempDir})
         Me.MenuItem1.Text = "Help"
         '
         'MenuItem2
@@ -190,10 +190,10 @@ Partial Class InputDataFile
         '
         Me.OpenFileDialog2.RestoreDirectory = True
         '
-        'VievTempDir
+        'ViewTempDir
         '
-        Me.VievTempDir.Index = 1
-        Me.VievTempDir.Text = "Where are temporary files saved?"
+        Me.ViewTempDir.Index = 1
+        Me.ViewTempDir.Text = "Where are temporary files saved?"
         '
         'InputDataFile
         '

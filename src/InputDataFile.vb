@@ -216,7 +216,7 @@ Public Class InputDataFile
         System.Diagnostics.Process.Start(InstructionsManual)
     End Sub
 
-    Private Sub VievTempDir_Click(sender As Object, e As EventArgs) Handles VievTempDir.Click
+    Private Sub ViewTempDir_Click(sender As Object, e As EventArgs) Handles ViewTempDir.Click
         If TmpDir.Length > 0 Then
             MsgBox("Temporary files for " & Pkg.Name & " are saved to directory" & vbCrLf & TmpDir, , Pkg.Name & " temporary files")
         Else

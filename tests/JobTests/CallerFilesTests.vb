@@ -59,7 +59,7 @@ Public Class CallerFilesTests
         s.Write("inputs.txt", s.P("data.txt"), s.P("missing.txt"), s.P("data2.txt"))
         s.Write("outputs.txt", s.P("res.odc"))
         s.Run("InputDataFile: ?mnuInput.MenuItems.Count; !mnuInput.MenuItems(2); !mnuOutput.MenuItems(1); " & _
-              "?DataFile.Text; ?Outfile.Text; !VievTempDir" & vbLf & "MsgBox: ok" & vbLf & CancelAtData, "1")
+              "?DataFile.Text; ?Outfile.Text; !ViewTempDir" & vbLf & "MsgBox: ok" & vbLf & CancelAtData, "1")
         Assert.Contains("InputDataFile.mnuInput.MenuItems.Count=3", s.Log)
         Assert.Contains("InputDataFile.DataFile.Text=" & s.P("data2.txt"), s.Log)
         Assert.Contains("InputDataFile.Outfile.Text=" & s.P("res.odc"), s.Log)
